@@ -159,6 +159,33 @@ namespace comEpsonFiscalDriverLib {
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispIdAttribute(35)]
         public virtual extern void SetMultiPrinter() ;
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(36)]
+        public virtual extern uint LastError { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(36)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(37)]
+        public virtual extern uint ReturnCode { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(37)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(38)]
+        public virtual extern uint State { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(38)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(39)]
+        public virtual extern uint PrinterStatus { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(39)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(40)]
+        public virtual extern uint FiscalStatus { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(40)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(41)]
+        public virtual extern uint BaudRate { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(41)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(41)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(42)]
+        public virtual extern uint ComPort { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(42)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(42)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(43)]
+        public virtual extern uint ProtocolType { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(43)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(43)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(44)]
+        public virtual extern string APIVersion { [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(44)] get; }
     }
     
     /// <summary>
@@ -223,5 +250,58 @@ namespace comEpsonFiscalDriverLib {
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispIdAttribute(35)]
         void SetMultiPrinter();
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(36)]
+        uint LastError { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(36)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(37)]
+        uint ReturnCode { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(37)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(38)]
+        uint State { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(38)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(39)]
+        uint PrinterStatus { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(39)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(40)]
+        uint FiscalStatus { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(40)] get; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(41)]
+        uint BaudRate { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(41)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(41)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(42)]
+        uint ComPort { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(42)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(42)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(43)]
+        uint ProtocolType { [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(43)] get; [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(43)] set; }
+        
+        [global::System.Runtime.InteropServices.DispIdAttribute(44)]
+        string APIVersion { [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [global::System.Runtime.InteropServices.DispIdAttribute(44)] get; }
+    }
+    
+    /// <summary>
+    /// The coclass interface: `new EpsonFiscalDriver()` creates an EpsonFiscalDriverClass, and
+    /// every call goes through IEpsonFiscalDriver.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComImportAttribute()]
+    [global::System.Runtime.InteropServices.GuidAttribute("20C263C6-30BA-4E2F-8CC7-8F770F1164E6")]
+    [global::System.Runtime.InteropServices.CoClassAttribute(typeof(global::comEpsonFiscalDriverLib.EpsonFiscalDriverClass))]
+    public interface EpsonFiscalDriver : global::comEpsonFiscalDriverLib.IEpsonFiscalDriver, global::comEpsonFiscalDriverLib._IEpsonFiscalDriverEvents_Event {
+    }
+    
+    /// <summary>
+    /// The driver's event interface, the one the EventProvider's Init looks up. It declares no
+    /// events.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComImportAttribute()]
+    [global::System.Runtime.InteropServices.GuidAttribute("596059BB-6830-4975-A444-3A0E6142E899")]
+    [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    public interface _IEpsonFiscalDriverEvents {
+    }
+    
+    [global::System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(global::comEpsonFiscalDriverLib._IEpsonFiscalDriverEvents), typeof(global::comEpsonFiscalDriverLib._IEpsonFiscalDriverEvents_EventProvider))]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    public interface _IEpsonFiscalDriverEvents_Event {
     }
 }
