@@ -314,11 +314,11 @@ static HRESULT ClosePort(Driver *d) {
     return S_OK;
 }
 
+/* Purge keeps LastError, so an error stays readable after the purge that follows a call. */
 static HRESULT Purge(Driver *d) {
     clear(d->pending, &d->npending);
     d->nanswer = 0;
     d->return_code = 0;
-    d->last_error = ERR_NONE;
     return S_OK;
 }
 

@@ -256,7 +256,7 @@ Public Class Form1
 
             End If
 
-            Select Case cmbPort.SelectedIndex
+            Select Case cmbPort.SelectedIndex - 1
                 Case 0
                 ToolStripStatusLabel2.Text = "     USB     "
                 Case 1
@@ -282,7 +282,7 @@ Public Class Form1
 
             End Select
 
-            If cmbPort.SelectedIndex <> 0 Then
+            If cmbPort.SelectedIndex <> 1 Then
                 Select Case cmbBaudRate.SelectedIndex
                     Case 0
                         ToolStripStatusLabel3.Text = "     9600     "
