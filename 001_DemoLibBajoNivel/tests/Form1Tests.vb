@@ -268,6 +268,7 @@ Public Class Form1Tests
             Assert.DoesNotContain("0802", log)
         Finally
             Directory.SetCurrentDirectory(anterior)
+            Directory.Delete(carpeta, True)
         End Try
     End Sub
 End Class
