@@ -133,25 +133,18 @@ Public Class Form1Tests
         Assert.False(Paneles())
     End Sub
 
+    ''' <summary>X (cambio de cajero) and Z (cierre de jornada), in both protocols.</summary>
     <Theory>
-    <InlineData(0, 0)>
-    <InlineData(1, 0)>
-    <InlineData(1, 1)>
-    Public Sub ReporteX(protocolo As Integer, modelo As Integer)
+    <InlineData("btnX", "Cambio de cajero.", 0, 0)>
+    <InlineData("btnX", "Cambio de cajero.", 1, 0)>
+    <InlineData("btnX", "Cambio de cajero.", 1, 1)>
+    <InlineData("btnZ", "Jornada cerrada.", 0, 0)>
+    <InlineData("btnZ", "Jornada cerrada.", 1, 0)>
+    <InlineData("btnZ", "Jornada cerrada.", 1, 1)>
+    Public Sub Reportes(boton As String, mensaje As String, protocolo As Integer, modelo As Integer)
         Conectar("0 (USB)", protocolo, modelo)
-        Click("btnX")
-        Assert.Contains("Cambio de cajero.", Log())
-        Assert.DoesNotContain("Error!", Log())
-    End Sub
-
-    <Theory>
-    <InlineData(0, 0)>
-    <InlineData(1, 0)>
-    <InlineData(1, 1)>
-    Public Sub ReporteZ(protocolo As Integer, modelo As Integer)
-        Conectar("0 (USB)", protocolo, modelo)
-        Click("btnZ")
-        Assert.Contains("Jornada cerrada.", Log())
+        Click(boton)
+        Assert.Contains(mensaje, Log())
         Assert.DoesNotContain("Error!", Log())
     End Sub
 
