@@ -65,7 +65,6 @@ Public Class EpsonFiscalTools
                 dato = ""
                 EFD.AddDataField(dato, 0)
                 error_code = 0
-                ret = ret + 1
                 If ret > long_dat Then Exit Do
             Else
                 dato = dato + Mid(cmd, ret, 1)

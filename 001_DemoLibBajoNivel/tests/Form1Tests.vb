@@ -237,31 +237,54 @@ Public Class Form1Tests
         Assert.Equal("", Log())
     End Sub
 
-    ''' <summary>The calls of EpsonFiscalTools that the form does not make.</summary>
-    <Fact>
-    Public Sub EpsonFiscalTools_OtrasLlamadas()
+    ''' <summary>Runs prueba with a new temporary folder, where the driver's log goes, as the working directory.</summary>
+    Private Sub EnCarpetaTemporal(prueba As Action(Of String))
         Dim carpeta = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim anterior = Directory.GetCurrentDirectory()
         Directory.CreateDirectory(carpeta)
         Directory.SetCurrentDirectory(carpeta)
         Try
-            Dim FP As New EpsonFiscalTools
-            FP.ConfigurarVelocidad(19200)
-            FP.ConfigurarProtocolo(EpsonFiscalTools.ProtocoloExtendido)
-            FP.ConfigurarPuerto("0")
-            Assert.Equal(0, FP.Conectar())
-            Assert.Equal({19200, 19200, 1, 1}, {FP.ObtenerVelocidad(), FP.ObtenerVelocidadFP(), FP.ObtenerProtocolo(), FP.ObtenerProtocoloFP()})
-            FP.ComenzarLog()
-            Assert.Equal(0, FP.EnviarComando("0801|0C00"))
-            FP.DetenerLog()
-            Assert.Equal("1", FP.ObtenerRespuestaExtendida(1))
-            FP.EnviarComando("0802|0C01")
-            Dim log = File.ReadAllText(Directory.GetFiles(carpeta).Single())
-            Assert.Contains("0801|0C00", log)
-            Assert.DoesNotContain("0802", log)
+            prueba(carpeta)
         Finally
             Directory.SetCurrentDirectory(anterior)
             Directory.Delete(carpeta, True)
         End Try
+    End Sub
+
+    ''' <summary>Compatible protocol: the Tique NC item, with its run of empty fields, reaches the printer as composed.</summary>
+    <Fact>
+    Public Sub ItemTiqueNCCompatibleLlegaComoSeCompuso()
+        EnCarpetaTemporal(
+            Sub(carpeta)
+                Conectar("0 (USB)", 0, 0)
+                CType(GetType(Form1).GetField("FP", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), EpsonFiscalTools).ComenzarLog()
+                Find(Of ComboBox)("cmbOpenVoucher").SelectedIndex = 1
+                Click("btnOpen")
+                Click("btnItemUp")
+                Assert.Contains("b|Descripcion de item|20000|1200|2100|M|00000|00000000|Linea 1 de descripcion|||0000|000000000000000 -> 0000",
+                                File.ReadAllText(Directory.GetFiles(carpeta).Single()))
+            End Sub)
+    End Sub
+
+    ''' <summary>The calls of EpsonFiscalTools that the form does not make.</summary>
+    <Fact>
+    Public Sub EpsonFiscalTools_OtrasLlamadas()
+        EnCarpetaTemporal(
+            Sub(carpeta)
+                Dim FP As New EpsonFiscalTools
+                FP.ConfigurarVelocidad(19200)
+                FP.ConfigurarProtocolo(EpsonFiscalTools.ProtocoloExtendido)
+                FP.ConfigurarPuerto("0")
+                Assert.Equal(0, FP.Conectar())
+                Assert.Equal({19200, 19200, 1, 1}, {FP.ObtenerVelocidad(), FP.ObtenerVelocidadFP(), FP.ObtenerProtocolo(), FP.ObtenerProtocoloFP()})
+                FP.ComenzarLog()
+                Assert.Equal(0, FP.EnviarComando("0801|0C00"))
+                FP.DetenerLog()
+                Assert.Equal("1", FP.ObtenerRespuestaExtendida(1))
+                FP.EnviarComando("0802|0C01")
+                Dim log = File.ReadAllText(Directory.GetFiles(carpeta).Single())
+                Assert.Contains("0801|0C00", log)
+                Assert.DoesNotContain("0802", log)
+            End Sub)
     End Sub
 End Class
