@@ -176,7 +176,7 @@ Public Class EpsonFiscalTools
 
     Public Sub New()
         'errores handler by Interface
-        errorList = New String() {"Exito", "Puerto en uso", "Numero de puerto invalido", "Puerto abierto", "Puerto cerrado", "retorno de inicializacion", "Puerto cerrado", "Maximo tamaño alcanzado", "Campo de datos invalido", "Operacion en progreso", "retorno de escritura", "retorno en tiempo de espera", "respuesta de rechazo recibida (NACK '0x15')", "Index invalido", "datos de comando invalido"}
+        errorList = New String() {"Exito", "Puerto en uso", "Numero de puerto invalido", "Puerto abierto", "Puerto cerrado", "retorno de inicializacion", "Puerto cerrado", "Maximo tamaño alcanzado", "Campo de datos invalido", "Operacion en progreso", "retorno de escritura", "retorno en tiempo de espera", "respuesta de rechazo recibida (NACK '0x15')", "Index invalido", "datos de comando invalido", "documento invalido"}
         ' Port "0" selects USB in NewConectar.
         myPortnumber = "0"
         myBaudRate = 9600
@@ -188,7 +188,7 @@ Public Class EpsonFiscalTools
         ret = EFD.LastError
         If ret = 0 Then
             ret = EFD.ReturnCode
-            ret = String.Format("{0:X4}", ret)
+            Return String.Format("{0:X4}", ret)
         End If
         Return ret
     End Function

@@ -607,10 +607,10 @@ Public Class Form1
     End Sub
 
     Private Sub btnLastError_Click(sender As Object, e As EventArgs) Handles btnLastError.Click
-        Dim retorno As Integer
+        Dim retorno As String
 
-        ' The code is logged as a plain decimal number through the info path, even when it is
-        ' non-zero.
+        ' The code is logged through the info path, even when it is non-zero: a driver error as
+        ' its number, else the printer's return code as four hex digits.
         retorno = FP.ultimoError()
         MostrarMensaje(0, "Ultimo error: " & retorno)
 

@@ -181,7 +181,7 @@ Public Class Form1Tests
         Conectar("0 (USB)")
         Click("btnItemUp")
         Consultar("btnLastError")
-        Assert.Contains("Ultimo error: 102", Log())
+        Assert.Contains("Ultimo error: 0102", Log())
     End Sub
 
     <Fact>
