@@ -72,7 +72,18 @@ namespace comEpsonFiscalDriverLib {
             this.m_ConnectionPointContainer = ((global::System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(container));
         }
         
+        /// <summary>
+        /// Unadvises every sink still attached and releases the connection point, if Init ran.
+        /// </summary>
         public void Dispose() {
+            if ((this.m_ConnectionPoint != null)) {
+                foreach (global::comEpsonFiscalDriverLib._IEpsonFiscalDriverEvents_SinkHelper sink in this.m_aEventSinkHelpers) {
+                    this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                }
+                this.m_aEventSinkHelpers.Clear();
+                global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                this.m_ConnectionPoint = null;
+            }
             global::System.GC.SuppressFinalize(this);
         }
     }
