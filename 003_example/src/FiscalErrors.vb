@@ -118,7 +118,7 @@ Friend Class FiscalErrors
     Public Shared XML_BAD_FORMAT As String = "0x0450"
     Public Shared UNFISCALIZATIONS_NOT_MATCH As String = "0x0451"
     Public Shared IMPOSSIBLE_DOWNLOAD_SBF As String = "0x0453"
-    Public Shared DOWNLOAD_SBF_ERROR As String = "0X0454"
+    Public Shared DOWNLOAD_SBF_ERROR As String = "0x0454"
     Public Shared IMPOSSIBLE_COPY_CERT As String = "0x0455"
     Public Shared CERT_NOT_INSTALL As String = "0x0456"
     ''' <summary>
@@ -245,9 +245,9 @@ Friend Class FiscalErrors
     Public Shared UNSUPPORTED_DOC_TYPE As String = "0x0814"
     Public Shared REGISTERED_FOR_NORMAL_DOCUMENTS As String = "0x0815"
     Public Shared REGISTERED_FOR_M_DOCUMENTS As String = "0x0816"
-    Public Shared JOURNALS_NOT_DOWNLOAD As String = "0X0817"
-    Public Shared CANT_SET_TWICE_IN_JOURNAL As String = "0X0818"
-    Public Shared ACTIVITY_LINE_REQUIRED As String = "0X0819"
+    Public Shared JOURNALS_NOT_DOWNLOAD As String = "0x0817"
+    Public Shared CANT_SET_TWICE_IN_JOURNAL As String = "0x0818"
+    Public Shared ACTIVITY_LINE_REQUIRED As String = "0x0819"
     ''' <summary>
     ''' The 0x09xx group: limits and lookups inside a transaction, such as overflow and underflow,
     ''' counts of items, VATs, payments and donations, entries not found, and which document is
@@ -343,7 +343,7 @@ Friend Class FiscalErrors
     Public Shared PAYMENT_INVALID_CODE As String = "0x0A31"
     Public Shared IMPOSSIBLE_TO_APPLY_DISCUPLF As String = "0x0A32"
     Public Shared OPERATION_INVALID_AFTER_PERCEPTIONS As String = "0x0A33"
-    Public Shared PERCEPTION_NOT_SUPPORT As String = "0X0A34"
+    Public Shared PERCEPTION_NOT_SUPPORT As String = "0x0A34"
     ''' <summary>
     ''' The 0x0Bxx group: customer, perception, tourist and remito checks on invoice-type tickets.
     ''' </summary>
@@ -360,7 +360,7 @@ Friend Class FiscalErrors
     Public Shared TCK_INV_TOURIST_NOT_ALLOWED As String = "0x0B0B"
     Public Shared TOURIST_LINE_EMPTY As String = "0x0B0C"
     Public Shared INVALID_CUSTOMER_DOC_NUMBER As String = "0x0B0D"
-    Public Shared INVALID_CUSTOMER_RESPONSABILITY As String = "0X0B1D"
+    Public Shared INVALID_CUSTOMER_RESPONSABILITY As String = "0x0B1D"
     Public Shared TCK_INV_NOT_SUPPORTED As String = "0x0B0E"
     Public Shared TCK_INV_REMITO_INVALID_DOC_ID As String = "0x0B11"
     Public Shared TCK_INV_REMITO_INVALID_POS As String = "0x0B12"
@@ -370,7 +370,7 @@ Friend Class FiscalErrors
     Public Shared OTHERS_PERCEPTION_MOUNT_INVALID As String = "0x0B15"
     Public Shared OTHERS_PERCEPTION_NOT_EXIST As String = "0x0B17"
     Public Shared INVALID_CUIT_CARRIER As String = "0x0B18"
-    Public Shared INVALID_COSTUMER_DOCUMENT As String = "0X0B19"
+    Public Shared INVALID_COSTUMER_DOCUMENT As String = "0x0B19"
     Public Shared INVALID_CUIT_COSTUMER As String = "0x0B1A"
     Public Shared INVALID_TYPE_DOCUMENT_BENEFICIARY As String = "0x0B1B"
     Public Shared INVALID_CUIT_BENEFICIARY As String = "0x0B1C"
@@ -783,14 +783,14 @@ Friend Class FiscalErrors
         {"0x0E1C", "NFR_NON_FISCAL_ALREADY_DEFINED"},
         {"0x0E1D", "NFR_MANAGER_REPORT_ALREADY_DEFINED"},
         {"0x0E1E", "NFR_INVALID_REPORT_NUMBER"},
-        {"0x0F01", "HNFR_DRUG_MAX_DOC_QUANTITY"},
-        {"0x0F02", "HNFR_SECTOR_CONDITION_FAILS"},
-        {"0x0F03", "HNFR_AMOUNT_INTERNAL_ERROR"},
-        {"0x0F04", "HNFR_PAYMENT_NOT_SUPPORTED"},
-        {"0x0F05", "HNFR_ITEM_TYPE_NOT_SUPPORTED"},
-        {"0x0F06", "HNFR_DISCUPLF_NOT_SUPPORTED"},
-        {"0x0F07", "HNFR_ONLY_ONE_ITEM_IN_RECEIPT_X"},
-        {"0x0F08", "HNFR_ITEM_QUANTITY_MUST_BE_ONE"},
+        {"0x1001", "HNFR_DRUG_MAX_DOC_QUANTITY"},
+        {"0x1002", "HNFR_SECTOR_CONDITION_FAILS"},
+        {"0x1003", "HNFR_AMOUNT_INTERNAL_ERROR"},
+        {"0x1004", "HNFR_PAYMENT_NOT_SUPPORTED"},
+        {"0x1005", "HNFR_ITEM_TYPE_NOT_SUPPORTED"},
+        {"0x1006", "HNFR_DISCUPLF_NOT_SUPPORTED"},
+        {"0x1007", "HNFR_ONLY_ONE_ITEM_IN_RECEIPT_X"},
+        {"0x1008", "HNFR_ITEM_QUANTITY_MUST_BE_ONE"},
         {"0x2001", "INVALID_MEMORY_RANGE"},
         {"0x2002", "RAM_MEMORY_ADDRESS_OVERFLOW"},
         {"0x2003", "FISCAL_MEMORY_ADDRESS_OVERFLOW"},

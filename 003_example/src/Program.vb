@@ -43,10 +43,12 @@ Module Program
                     Console.Write("Progama terminado, presione Enter para cerrar la consola.")
                     Console.Read()
                 ElseIf opcion = 1 Then
-                    ' Repeats until one of the four port codes 0 to 3 is entered.
+                    ' Repeats until one of the four port codes 0 to 3 is entered; the end of the
+                    ' input throws, which ends the program.
                     While 1
                         Console.Write("Ingrese el ( 0:usb, 1:serie, 2:http, 3:https ) puerto de comunicacion con controladora fiscal: ")
                         puerto = Console.ReadLine()
+                        If puerto Is Nothing Then Throw New EndOfStreamException()
                         If puerto = "0" Or puerto = "1" Or puerto = "2" Or puerto = "3" Then
                             Exit While
                         End If
