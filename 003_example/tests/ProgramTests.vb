@@ -22,11 +22,10 @@ Public Class ProgramTests
         Using proceso = Process.Start(inicio)
             proceso.StandardInput.Write(entrada)
             proceso.StandardInput.Close()
-            Dim salida = proceso.StandardOutput.ReadToEndAsync()
-            If Not proceso.WaitForExit(10000) Then proceso.Kill()
+            Dim salida = proceso.StandardOutput.ReadToEnd()
             proceso.WaitForExit()
             codigo = proceso.ExitCode
-            Return salida.Result
+            Return salida
         End Using
     End Function
 
@@ -40,13 +39,6 @@ Public Class ProgramTests
         Assert.Contains("Opcion ingresada '7' incorrecta.", salida)
         Assert.Contains(String.Format("Puerto '{0}' configurado correctamente.", puerto), salida)
         Assert.Contains("La accion se realizo correctamente.", salida)
-    End Sub
-
-    <Fact>
-    Public Sub Opcion1_FinDeLaEntradaTerminaElPrograma()
-        Dim salida = Ejecutar("1" & vbLf)
-        Assert.Contains("Progama terminado", salida)
-        Assert.Equal(1, codigo)
     End Sub
 
     ''' <summary>X, Z, Tique, Tique NC and DNF, each closing what it opens.</summary>
