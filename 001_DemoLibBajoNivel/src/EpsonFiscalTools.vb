@@ -42,44 +42,37 @@ Public Class EpsonFiscalTools
 #Region "Funciones Tools usadas por Interface"
 
     Public Function tools_load_command(ByVal cmd As String) As Integer
-        Dim error_code As Integer
         Dim dato As String
-        Dim ret As Integer
+        Dim posicion As Integer
         Dim long_dat As Integer
         EFD.Purge()
         dato = ""
         long_dat = Len(cmd)
-        ret = 1
+        posicion = 1
         ' Splits cmd on "|" into data fields, in order. For example, "A|B" gives the fields "A"
         ' and "B", and "A|" gives "A" and an empty field.
-        Do Until ret > long_dat
-            If Mid(cmd, ret, 1) = "|" Then
-                error_code = Len(dato)
-                EFD.AddDataField(dato, error_code)
-                error_code = 0
+        Do Until posicion > long_dat
+            If Mid(cmd, posicion, 1) = "|" Then
+                EFD.AddDataField(dato, Len(dato))
                 dato = ""
-                ret = ret + 1
-                If ret > long_dat Then Exit Do
+                posicion = posicion + 1
+                If posicion > long_dat Then Exit Do
             End If
-            If Mid(cmd, ret, 1) = "|" Then
+            If Mid(cmd, posicion, 1) = "|" Then
                 dato = ""
                 EFD.AddDataField(dato, 0)
-                error_code = 0
-                If ret > long_dat Then Exit Do
+                If posicion > long_dat Then Exit Do
             Else
-                dato = dato + Mid(cmd, ret, 1)
+                dato = dato + Mid(cmd, posicion, 1)
             End If
-        ret = ret + 1
+        posicion = posicion + 1
         Loop
         ' The last field is always added, even when empty. So an empty cmd still sends one empty
         ' field.
         If dato = "" Then
             EFD.AddDataField(dato, 0)
-            error_code = 0
         Else
-            error_code = Len(dato)
-            EFD.AddDataField(dato, error_code)
-            error_code = 0
+            EFD.AddDataField(dato, Len(dato))
         End If
         ' Compatible protocol only: the fields loaded above go out through SendCommand.
         tools_load_command = tools_send_command()
@@ -89,7 +82,7 @@ Public Class EpsonFiscalTools
         Dim ret As Integer
         Dim timeout As Integer
         Dim count As Byte
-        Dim temp As Byte
+        Dim elapsedWindows As Byte
         Dim stopWatchTime As Integer
         Dim stopWatchPivot As Integer
         Dim sw As System.Diagnostics.Stopwatch
@@ -103,20 +96,21 @@ Public Class EpsonFiscalTools
             timeout = 3
             count = 3
             timeout = timeout * 1000
-            temp = 0
+            elapsedWindows = 0
             stopWatchPivot = 0
             sw.Start()
 
-            Do While temp < count
+            Do While elapsedWindows < count
 
                 If EFD.State = EFPROT_IDLE Then
                     Exit Do
                 Else
                     stopWatchTime = sw.Elapsed.TotalMilliseconds
-                    ' temp counts whole 3 s windows that pass while the state is not idle.
+                    ' elapsedWindows counts whole 3 s windows that pass while the state is not
+                    ' idle.
                     If stopWatchTime - stopWatchPivot >= timeout Then
                         stopWatchPivot = stopWatchTime
-                        temp += 1
+                        elapsedWindows += 1
                     End If
                 End If
 
@@ -125,7 +119,7 @@ Public Class EpsonFiscalTools
 
             ' When all windows pass without idle, this returns ERROR_TIMEOUT (&HB) instead of a
             ' driver or printer code.
-            If temp = count Then
+            If elapsedWindows = count Then
                 ret = ERROR_TIMEOUT
                 Exit Do
             End If
@@ -295,15 +289,11 @@ Public Class EpsonFiscalTools
 
     Public Function Desconectar() As Integer
         EFD.ClosePort()
-        Dim ret As Integer
-        ret = EFD.LastError
-        Return ret
+        Return EFD.LastError
     End Function
 
     Public Function EnviarComando(ByVal cmd As String) As Integer
-        Dim ret As Integer
-        ret = tools_send_data(cmd)
-        Return ret
+        Return tools_send_data(cmd)
     End Function
 
     Public Function ObtenerRespuestaExtendida(ByVal numero_campo As Integer) As String
