@@ -8,7 +8,7 @@ Module Program
         Dim location As String = ""
         Dim bauds As String = ""
         Dim config As String = ""
-        Dim aux As String
+        Dim puertoConfigurado As String
         Dim myFiscalDriver As FiscalDriver = New FiscalDriver("communication.log")
         Dim myFiscalResponse As tFiscalResponse = Nothing
 
@@ -88,9 +88,9 @@ Module Program
 
                     ' The returned text is what gets echoed; without option 1 the driver keeps its
                     ' current port setting.
-                    aux = myFiscalDriver.ConfigPort(puerto, location, bauds)
+                    puertoConfigurado = myFiscalDriver.ConfigPort(puerto, location, bauds)
 
-                    Console.WriteLine(String.Format("Puerto '{0}' configurado correctamente.{1}", aux, Environment.NewLine))
+                    Console.WriteLine(String.Format("Puerto '{0}' configurado correctamente.{1}", puertoConfigurado, Environment.NewLine))
                 Else
                     If opcion = 2 Then
                         ' Each action opens and closes the port itself, so no connection stays
@@ -128,13 +128,13 @@ Module Program
                         myFiscalDriver.SendCommandVerify(CMDTemplates.DNF_CLOSE, myFiscalResponse)
                         myFiscalDriver.Close()
                     ElseIf opcion = 7 Then
-                        Dim myStr As String = ""
+                        Dim certificado As String = ""
                         myFiscalDriver.Open()
-                        myFiscalDriver.DownloadFileFromFp(CMDTemplates.START_DOWNLOAD, CMDTemplates.NEXT_DOWNLOAD, CMDTemplates.END_DOWNLOAD, myStr)
+                        myFiscalDriver.DownloadFileFromFp(CMDTemplates.START_DOWNLOAD, CMDTemplates.NEXT_DOWNLOAD, CMDTemplates.END_DOWNLOAD, certificado)
                         myFiscalDriver.Close()
                         ' Written after Close to the working directory; an existing file is
                         ' overwritten and a newline appended.
-                        File.WriteAllText(Path.Combine(Directory.GetCurrentDirectory(), "descarga_ctd.pem"), String.Format("{0}{1}", myStr, Environment.NewLine))
+                        File.WriteAllText(Path.Combine(Directory.GetCurrentDirectory(), "descarga_ctd.pem"), String.Format("{0}{1}", certificado, Environment.NewLine))
                     ElseIf opcion = 8 Then
                         ' Needs no device, and Continue While skips the success message.
                         Console.WriteLine(String.Format("DLL Version: {0}.{1}", myFiscalDriver.GetDLLVersion(), Environment.NewLine))
