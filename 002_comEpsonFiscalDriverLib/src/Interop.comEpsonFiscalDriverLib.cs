@@ -58,7 +58,7 @@ namespace comEpsonFiscalDriverLib {
             // Throws COMException if the container exposes no connection point for this interface;
             // m_ConnectionPoint is then left unset.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            this.m_ConnectionPoint = ((global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             // Keeps every sink referenced so its cookie is still available when it is
             // disconnected.
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();
