@@ -61,7 +61,6 @@ Public Class EpsonFiscalTools
             If Mid(cmd, posicion, 1) = "|" Then
                 dato = ""
                 EFD.AddDataField(dato, 0)
-                If posicion > long_dat Then Exit Do
             Else
                 dato = dato + Mid(cmd, posicion, 1)
             End If
